@@ -1,0 +1,260 @@
+Option Strict On
+Option Explicit On 
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+    ''' <summary>
+    ''' Index of the last unit clicked, 0 to 6 in the order bit, byte, kilo, mega, giga, tera, peta.
+    ''' It is passed to CComp together with the text of that unit's box.
+    ''' </summary>
+    Private opt As Integer
+    Private daysLeft As Integer
+
+    Friend WithEvents txtBit As System.Windows.Forms.TextBox
+    Friend WithEvents txtByte As System.Windows.Forms.TextBox
+    Friend WithEvents txtKilo As System.Windows.Forms.TextBox
+    Friend WithEvents txtMega As System.Windows.Forms.TextBox
+    Friend WithEvents txtGiga As System.Windows.Forms.TextBox
+    Friend WithEvents txtTera As System.Windows.Forms.TextBox
+    Friend WithEvents txtPeta As System.Windows.Forms.TextBox
+    ''' <summary>
+    ''' Each unit handler highlights its own box and converts from that box's text. It then rewrites
+    ''' all seven boxes, its own included, from the CComp result.
+    ''' </summary>
+    Private Sub btBit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btBit.Click
+        txtBit.BackColor = Color.PaleTurquoise
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.White
+
+        opt = 0
+        Dim v As New CComp(txtBit.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btByte_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btByte.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.PaleTurquoise
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.White
+
+        opt = 1
+        Dim v As New CComp(txtByte.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btKilo_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btKilo.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.PaleTurquoise
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.White
+
+        opt = 2
+        Dim v As New CComp(txtKilo.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btMega_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btMega.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.PaleTurquoise
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.White
+
+        opt = 3
+        Dim v As New CComp(txtMega.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btGiga_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btGiga.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.PaleTurquoise
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.White
+
+        opt = 4
+        Dim v As New CComp(txtGiga.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btTera_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btTera.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.PaleTurquoise
+        txtPeta.BackColor = Color.White
+
+        opt = 5
+        Dim v As New CComp(txtTera.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+    End Sub
+    Private Sub btPeta_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btPeta.Click
+        txtBit.BackColor = Color.White
+        txtByte.BackColor = Color.White
+        txtKilo.BackColor = Color.White
+        txtMega.BackColor = Color.White
+        txtGiga.BackColor = Color.White
+        txtTera.BackColor = Color.White
+        txtPeta.BackColor = Color.PaleTurquoise
+        opt = 6
+        Dim v As New CComp(txtPeta.Text, opt)
+        txtBit.Text = v.bit
+        txtByte.Text = v.byt
+        txtKilo.Text = v.kilobyte
+        txtMega.Text = v.megabyte
+        txtGiga.Text = v.gigabyte
+        txtTera.Text = v.terabyte
+        txtPeta.Text = v.petabyte
+        v = Nothing
+        GC.Collect()
+
+
+    End Sub
+    Private Sub frmMain_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' A negative count means no trial countdown, so the caption is left as it is. Zero still
+        ' shows. With daysLeft = 12 the caption gains "  ***12 days left***".
+        If daysLeft >= 0 Then
+            title += "  ***" + daysLeft.ToString + " days left***"
+            Me.Text = title
+        End If
+    End Sub
+
+End Class
+''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
+Public Class Form1
+    ''' <summary>
+    ''' Tick counter. The splash moves on when it reaches 20.
+    ''' </summary>
+    Private up As Integer = 0
+    ''' <summary>
+    ''' Stays -1 when the licence is already valid, so frmMain shows no countdown.
+    ''' </summary>
+    Private daysLeft As Integer = -1
+    Public Const PD_PRODUCT_ID As Integer = 21298
+    ''' <summary>
+    ''' Declare loads PlimWare.dll only at the first call. A missing DLL therefore shows up as an
+    ''' exception inside Form1_Load.
+    ''' </summary>
+    Declare Function PlimusInit Lib "PlimWare.dll" (ByVal productId As Long) As Long
+    Declare Function PlimusInitSilent Lib "PlimWare.dll" (ByVal productId As Long) As Long
+    Declare Function PlimusUserLogin Lib "PlimWare.dll" () As Long
+    Declare Function PlimusForgetLoginInfo Lib "PlimWare.dll" () As Long
+    Declare Function PlimusChargeRequest Lib "PlimWare.dll" (ByVal actionId As Long) As Long
+    Declare Function PlimusAuthRequest Lib "PlimWare.dll" (ByVal actionId As Long) As Long
+    Declare Function PlimusConfirmRequest Lib "PlimWare.dll" (ByVal authCode As Long) As Long
+    Declare Function PlimusIsAppValid Lib "PlimWare.dll" () As Long
+    Declare Function PlimusDaysLeft Lib "PlimWare.dll" () As Long
+    Declare Function PlimusCheckTrialPeriod Lib "PlimWare.dll" () As Long
+    Declare Function PlimusEnterRegisterKey Lib "PlimWare.dll" () As Long
+    Declare Function PlimusPurchaseSharewareContract Lib "PlimWare.dll" () As Long
+
+    Public Sub New()
+        MyBase.New()
+
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Increment adds the growing counter, not 1. The bar value runs 1, 3, 6, 10, 15 and is capped
+    ''' at Maximum 20 from the sixth tick, yet the switch still waits for tick 20.
+    ''' </summary>
+    Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
+        up = up + 1
+
+        ProgressBar1.Increment(CType(up, Integer))
+        If up >= 20 Then
+            ' The splash is hidden rather than closed, so it stays alive while frmMain runs.
+            Dim nextform As New frmMain(daysLeft)
+            nextform.Show()
+            Timer1.Enabled = False
+            Me.Hide()
+        End If
+    End Sub
+    ''' <summary>
+    ''' End stops the whole process at once, without running the rest of this handler.
+    ''' </summary>
+    Private Sub Form1_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ' end this app if PlimusInitSilent() returns 0
+        If (PlimusInitSilent(PD_PRODUCT_ID) <= 0) Then
+            End
+        End If
+        ' PlimusCheckTrialPeriod function checks/activates your 
+        ' application trial period. Do not forget to set it in your
+        ' Plimus workshop product
+        If (PlimusIsAppValid() <= 0) Then
+            ' The nag form is created on every unlicensed start, but it is shown only when the
+            ' trial check fails.
+            Dim keyForm As New nag1
+            If (PlimusCheckTrialPeriod() <= 0) Then
+                ' here we set shareware contract expired                   
+                Timer1.Enabled = False
+                keyForm.Show()
+                Me.Hide()
+            Else
+                ' Only trial users get a day count. CType throws OverflowException if the returned
+                ' Long is outside the Integer range.
+                daysLeft = CType(PlimusDaysLeft(), Integer)
+            End If
+        End If
+        Timer1.Enabled = True
+    End Sub
+
+End Class

@@ -1,0 +1,16 @@
+Public Class UCWorldTime
+
+    ''' <summary>
+    ''' InitializeComponent creates the four place labels. Nothing else is set up here.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+        'Add any initialization after the InitializeComponent() call.
+
+    End Sub
+
+End Class
