@@ -213,13 +213,12 @@ Public Class Form1
     End Sub
 
     ''' <summary>
-    ''' Increment adds the growing counter, not 1. The bar value runs 1, 3, 6, 10, 15 and is capped
-    ''' at Maximum 20 from the sixth tick, yet the switch still waits for tick 20.
+    ''' The bar moves one step a tick, so it is full (Maximum 20) at tick 20, when the switch comes.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         up = up + 1
 
-        ProgressBar1.Increment(CType(up, Integer))
+        ProgressBar1.Increment(1)
         If up >= 20 Then
             ' The splash is hidden rather than closed, so it stays alive while frmMain runs.
             Dim nextform As New frmMain(daysLeft)
@@ -247,7 +246,9 @@ Public Class Form1
                 ' here we set shareware contract expired                   
                 Timer1.Enabled = False
                 keyForm.Show()
-                Me.Hide()
+                ' A Hide during Load is undone when the showing ends, so it is queued until then.
+                Me.BeginInvoke(New MethodInvoker(AddressOf Me.Hide))
+                Exit Sub
             Else
                 ' Only trial users get a day count. CType throws OverflowException if the returned
                 ' Long is outside the Integer range.

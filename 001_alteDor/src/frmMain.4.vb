@@ -26,6 +26,13 @@ Partial Public Class frmMain
 
     Private title As String = "Northwind Tools - Calc JaldeVik"
 
+    ''' <summary>
+    ''' The splash is only hidden behind this window, so closing it ends the program.
+    ''' </summary>
+    Private Sub frmMain_Closed(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Closed
+        Application.Exit()
+    End Sub
+
 #Region " Click Events "
 
     Private Sub lnkAbout_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) _

@@ -61,6 +61,20 @@ namespace PlimActiveLib
 
 		}	
         
+		/// <summary>
+		/// Unadvises every sink and releases the connection point. Init runs only when a sink is
+		/// added, so until then there is nothing to release.
+		/// </summary>
+		public void Finalize()
+		{
+			if (m_ConnectionPoint == null)
+				return;
+			foreach (_DPlimActiveEvents_SinkHelper aSinkHelper in m_aEventSinkHelpers)
+				m_ConnectionPoint.Unadvise(aSinkHelper.m_dwCookie);
+			Marshal.ReleaseComObject(m_ConnectionPoint);
+			m_ConnectionPoint = null;
+		}
+
 		//IDisposable
 		public void Dispose()
 		{
@@ -151,6 +165,35 @@ namespace PlimActiveLib
 		[DispId(13)]
 		[MethodImplAttribute(MethodImplOptions.PreserveSig | MethodImplOptions.InternalCall)]
 		public virtual extern int PlimusValidateRegisterKey(ref SByte theKey);
+	}
+
+	/// <summary>
+	/// The event sink interface; the control raises no events through it. Its IID is the one Init
+	/// asks the connection point container for.
+	/// </summary>
+	[Guid("898C0D8F-EB17-4CD6-A113-EC2E55889538")]
+	[TypeLibType((short) 4096)]
+	[InterfaceType(2)]
+	[ComImport()]
+	public interface _DPlimActiveEvents
+	{
+	}
+
+	[ComEventInterface(typeof(_DPlimActiveEvents), typeof(_DPlimActiveEvents_EventProvider))]
+	[TypeLibType((short) 16)]
+	[ComVisible(false)]
+	public interface _DPlimActiveEvents_Event
+	{
+	}
+
+	/// <summary>
+	/// The coclass interface: "new PlimActive()" creates a PlimActiveClass.
+	/// </summary>
+	[Guid("652A8CEC-7C1A-498F-BC91-948FF764422D")]
+	[CoClass(typeof(PlimActiveClass))]
+	[ComImport()]
+	public interface PlimActive : _DPlimActive, _DPlimActiveEvents_Event
+	{
 	}
 
 	/// <summary>
