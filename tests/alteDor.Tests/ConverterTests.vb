@@ -128,19 +128,15 @@ Public Class ConverterTests
         CloseAndExpectNoForms(shown(0))
     End Sub
 
-    <Fact>
-    Public Sub PaidStartOpensTheConverterWithThePlainCaption()
-        Dim shown() As Form = StartSplash(1, 0, 0)
-        Dim main As frmMain = Assert.IsType(Of frmMain)(Assert.Single(shown))
-        Assert.Equal("Northwind Tools - Calc JaldeVik", main.Text)
-        CloseAndExpectNoForms(main)
-    End Sub
-
-    <Fact>
-    Public Sub TrialStartOpensTheConverterWithTheDaysLeft()
-        Dim shown() As Form = StartSplash(0, 1, 12)
-        Dim main As frmMain = Assert.IsType(Of frmMain)(Assert.Single(shown))
-        Assert.EndsWith("  ***12 days left***", main.Text)
+    ''' <summary>
+    ''' Paid, then a trial with 12 days left: the converter opens after the twenty ticks.
+    ''' </summary>
+    <Theory>
+    <InlineData(1L, 0L, 0L, "Northwind Tools - Calc JaldeVik")>
+    <InlineData(0L, 1L, 12L, "Northwind Tools - Calc JaldeVik  ***12 days left***")>
+    Public Sub LicensedOrTrialStartOpensTheConverter(ByVal isAppValid As Long, ByVal checkTrialPeriod As Long, ByVal daysLeft As Long, ByVal caption As String)
+        Dim main As frmMain = Assert.IsType(Of frmMain)(Assert.Single(StartSplash(isAppValid, checkTrialPeriod, daysLeft)))
+        Assert.Equal(caption, main.Text)
         CloseAndExpectNoForms(main)
     End Sub
 
