@@ -1,6 +1,7 @@
 using System;
 using System.Diagnostics;
 using System.IO;
+using System.Threading.Tasks;
 using System.Windows.Forms;
 using AxPlimActiveLib;
 using Xunit;
@@ -30,8 +31,8 @@ namespace Interop.Tests
             start.RedirectStandardError = true;
             using (Process welbeVan = Process.Start(start))
             {
-                string error = welbeVan.StandardError.ReadToEndAsync().Result;
-                output = welbeVan.StandardOutput.ReadToEnd() + error;
+                Task<string> error = welbeVan.StandardError.ReadToEndAsync();
+                output = welbeVan.StandardOutput.ReadToEnd() + error.Result;
                 welbeVan.WaitForExit();
                 return welbeVan.ExitCode;
             }

@@ -1,11 +1,3 @@
-Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Linq
-Imports System.Reflection
-Imports System.Windows.Forms
-Imports Xunit
-Imports _alteDor
-
 ''' <summary>
 ''' Drives the real windows: text typed into the boxes found by name, buttons pressed with
 ''' PerformClick, the other boxes read back.
