@@ -62,8 +62,8 @@ namespace PlimActiveLib
 		}	
         
 		/// <summary>
-		/// Unadvises every sink and releases the connection point. Init runs only when a sink is
-		/// added, so until then there is nothing to release.
+		/// Unadvises every sink and releases the connection point. Until Init has found the
+		/// connection point there is nothing to release.
 		/// </summary>
 		public void Finalize()
 		{
