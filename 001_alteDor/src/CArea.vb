@@ -28,44 +28,52 @@ Public Class CArea
     Sub New(ByVal numValue As String, ByVal optionValue As Integer)
         mOption = optionValue
 
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
         ' Each case stores the input first because the matching op reads it back through Val. Val
         ' takes the leading numeric text and returns 0 when there is none, so empty or non-numeric
         ' input gives 0 in every unit.
-        Select Case mOption
-            Case 0
-                mSi = numValue
-                op0()
-            Case 1
-                mSf = numValue
-                op1()
-            Case 2
-                mSy = numValue
-                op2()
-            Case 3
-                mAcre = numValue
-                op3()
-            Case 4
-                mSm = numValue
-                op4()
-            Case 5
-                mSmm = numValue
-                op5()
-            Case 6
-                mScm = numValue
-                op6()
-            Case 7
-                mSmeter = numValue
-                op7()
-            Case 8
-                mAre = numValue
-                op8()
-            Case 9
-                mHectare = numValue
-                op9()
-            Case 10
-                mSk = numValue
-                op10()
-        End Select
+        Try
+            Select Case mOption
+                Case 0
+                    mSi = numValue
+                    op0()
+                Case 1
+                    mSf = numValue
+                    op1()
+                Case 2
+                    mSy = numValue
+                    op2()
+                Case 3
+                    mAcre = numValue
+                    op3()
+                Case 4
+                    mSm = numValue
+                    op4()
+                Case 5
+                    mSmm = numValue
+                    op5()
+                Case 6
+                    mScm = numValue
+                    op6()
+                Case 7
+                    mSmeter = numValue
+                    op7()
+                Case 8
+                    mAre = numValue
+                    op8()
+                Case 9
+                    mHectare = numValue
+                    op9()
+                Case 10
+                    mSk = numValue
+                    op10()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
 
     End Sub
 

@@ -26,22 +26,30 @@ Public Class CCapacity
     ''' </summary>
     Sub New(ByVal numValue As String, ByVal optionValue As Integer)
         mOption = optionValue
-        Select Case mOption
-            Case 0 : mTeaspoon = numValue : op0()
-            Case 1 : mTablespoon = numValue : op1()
-            Case 2 : mFluidOunce = numValue : op2()
-            Case 3 : mCup = numValue : op3()
-            Case 4 : mPint = numValue : op4()
-            Case 5 : mQuart = numValue : op5()
-            Case 6 : mGallon = numValue : op6()
-            Case 7 : mPeck = numValue : op7()
-            Case 8 : mBushel = numValue : op8()
-            Case 9 : mBarrel = numValue : op9()
-            Case 10 : mMilliliter = numValue : op10()
-            Case 11 : mCentiliter = numValue : op11()
-            Case 12 : mDeciliter = numValue : op12()
-            Case 13 : mLiter = numValue : op13()
-        End Select
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
+        Try
+            Select Case mOption
+                Case 0 : mTeaspoon = numValue : op0()
+                Case 1 : mTablespoon = numValue : op1()
+                Case 2 : mFluidOunce = numValue : op2()
+                Case 3 : mCup = numValue : op3()
+                Case 4 : mPint = numValue : op4()
+                Case 5 : mQuart = numValue : op5()
+                Case 6 : mGallon = numValue : op6()
+                Case 7 : mPeck = numValue : op7()
+                Case 8 : mBushel = numValue : op8()
+                Case 9 : mBarrel = numValue : op9()
+                Case 10 : mMilliliter = numValue : op10()
+                Case 11 : mCentiliter = numValue : op11()
+                Case 12 : mDeciliter = numValue : op12()
+                Case 13 : mLiter = numValue : op13()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
     End Sub
 
     ''' <summary>

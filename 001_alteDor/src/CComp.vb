@@ -13,16 +13,24 @@ Public Class CComp
     ''' </summary>
     Public Sub New(ByVal numValue As String, ByVal optionValue As Integer)
         mOption = optionValue
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
         ' Only options 0 to 6 are handled. Any other value leaves every property Nothing.
-        Select Case mOption
-            Case 0 : mBit = numValue : op0()
-            Case 1 : mByte = numValue : op1()
-            Case 2 : mKB = numValue : op2()
-            Case 3 : mMB = numValue : op3()
-            Case 4 : mGB = numValue : op4()
-            Case 5 : mTB = numValue : op5()
-            Case 6 : mPB = numValue : op6()
-        End Select
+        Try
+            Select Case mOption
+                Case 0 : mBit = numValue : op0()
+                Case 1 : mByte = numValue : op1()
+                Case 2 : mKB = numValue : op2()
+                Case 3 : mMB = numValue : op3()
+                Case 4 : mGB = numValue : op4()
+                Case 5 : mTB = numValue : op5()
+                Case 6 : mPB = numValue : op6()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
         Dim ua As Integer
     End Sub
     Public Sub op0()

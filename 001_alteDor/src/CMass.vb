@@ -23,34 +23,42 @@ Public Class CMass
 
         mOption = optionValue
 
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
         ' Only options 0 to 7 are handled. Any other value leaves every field Nothing, so all
         ' properties return Nothing.
-        Select Case mOption
-            Case 0 'grain
-                Me.mGrain = numValue
-                op0()
-            Case 1
-                Me.mOunce = numValue
-                op1()
-            Case 2
-                Me.mPound = numValue
-                op2()
-            Case 3
-                Me.mShortTon = numValue
-                op3()
-            Case 4
-                Me.mLongTon = numValue
-                op4()
-            Case 5
-                Me.mGram = numValue
-                op5()
-            Case 6
-                Me.mKilogram = numValue
-                op6()
-            Case 7
-                Me.mMetricTon = numValue
-                op7()
-        End Select
+        Try
+            Select Case mOption
+                Case 0 'grain
+                    Me.mGrain = numValue
+                    op0()
+                Case 1
+                    Me.mOunce = numValue
+                    op1()
+                Case 2
+                    Me.mPound = numValue
+                    op2()
+                Case 3
+                    Me.mShortTon = numValue
+                    op3()
+                Case 4
+                    Me.mLongTon = numValue
+                    op4()
+                Case 5
+                    Me.mGram = numValue
+                    op5()
+                Case 6
+                    Me.mKilogram = numValue
+                    op6()
+                Case 7
+                    Me.mMetricTon = numValue
+                    op7()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
 
     End Sub
 

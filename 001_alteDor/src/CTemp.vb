@@ -12,18 +12,26 @@ Public Class CTemp
 
     Public Sub New(ByVal numValue As String, ByVal OptionValue As Integer)
         mOption = OptionValue
-        Select Case mOption
-            Case 0
-                mFahren = numValue
-                op0()
-            Case 1
-                mCelsius = numValue
-                op1()
-            Case 2
-                mKelvin = numValue
-                op2()
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
+        Try
+            Select Case mOption
+                Case 0
+                    mFahren = numValue
+                    op0()
+                Case 1
+                    mCelsius = numValue
+                    op1()
+                Case 2
+                    mKelvin = numValue
+                    op2()
 
-        End Select
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
     End Sub
     ''' <summary>
     ''' Val reads the leading number and gives 0 for text without one. Kelvin is taken from the

@@ -8,29 +8,37 @@ Public Class CVolume
 
     Public Sub New(ByVal numValue As String, ByVal optionValue As Integer)
         moption = optionValue
-        Select Case moption
-            Case 0
-                mci = numValue
-                op0()
-            Case 1
-                mcf = numValue
-                op1()
-            Case 2
-                mcy = numValue
-                op2()
-            Case 3
-                mcmm = numValue
-                op3()
-            Case 4
-                mccm = numValue
-                op4()
-            Case 5
-                mcdm = numValue
-                op5()
-            Case 6
-                mcm = numValue
-                op6()
-        End Select
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
+        Try
+            Select Case moption
+                Case 0
+                    mci = numValue
+                    op0()
+                Case 1
+                    mcf = numValue
+                    op1()
+                Case 2
+                    mcy = numValue
+                    op2()
+                Case 3
+                    mcmm = numValue
+                    op3()
+                Case 4
+                    mccm = numValue
+                    op4()
+                Case 5
+                    mcdm = numValue
+                    op5()
+                Case 6
+                    mcm = numValue
+                    op6()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
     End Sub
     ''' <summary>
     ''' Each step parses the string written by an earlier step, so the order of assignments must be

@@ -31,47 +31,55 @@ Public Class CLength
     ''' </summary>
     Public Sub New(ByVal numValue As String, ByVal optionValue As Integer)
         mOption = optionValue
-        Select Case mOption
-            Case 0
-                mInches = numValue
-                op0()
-            Case 1
-                mFeet = numValue
-                op1()
-            Case 2
-                mYard = numValue
-                op2()
-            Case 3
-                mChains = numValue
-                op3()
-            Case 4
-                mFurlongs = numValue
-                op4()
-            Case 5
-                mMiles = numValue
-                op5()
-            Case 6
-                mMm = numValue
-                op6()
-            Case 7
-                mCm = numValue
-                op7()
-            Case 8
-                mDm = numValue
-                op8()
-            Case 9
-                mM = numValue
-                op9()
-            Case 10
-                mDam = numValue
-                op10()
-            Case 11
-                mHm = numValue
-                op11()
-            Case 12
-                mKm = numValue
-                op12()
-        End Select
+        ' Val reads only a point as the decimal separator, so the results are written as text
+        ' in the invariant culture while they are worked out.
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = CultureInfo.InvariantCulture
+        Try
+            Select Case mOption
+                Case 0
+                    mInches = numValue
+                    op0()
+                Case 1
+                    mFeet = numValue
+                    op1()
+                Case 2
+                    mYard = numValue
+                    op2()
+                Case 3
+                    mChains = numValue
+                    op3()
+                Case 4
+                    mFurlongs = numValue
+                    op4()
+                Case 5
+                    mMiles = numValue
+                    op5()
+                Case 6
+                    mMm = numValue
+                    op6()
+                Case 7
+                    mCm = numValue
+                    op7()
+                Case 8
+                    mDm = numValue
+                    op8()
+                Case 9
+                    mM = numValue
+                    op9()
+                Case 10
+                    mDam = numValue
+                    op10()
+                Case 11
+                    mHm = numValue
+                    op11()
+                Case 12
+                    mKm = numValue
+                    op12()
+            End Select
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
     End Sub
 
     ''' <summary>

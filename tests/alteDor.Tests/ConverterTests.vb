@@ -58,6 +58,28 @@ Public Class ConverterTests
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Under a locale that writes decimals with a comma, each row's second result is read back from
+    ''' a fractional first one.
+    ''' </summary>
+    <Theory>
+    <InlineData("Pint", "1", "Quart=0.5", "Peck=0.0625")>
+    <InlineData("Byte", "512", "Kilo=0.5", "Mega=0.00048828125")>
+    <InlineData("Inches", "18", "Feet=1.5", "Yard=0.5")>
+    <InlineData("Si", "648", "Sf=4.5", "Sy=0.5")>
+    <InlineData("Ounce", "8", "Pound=0.5", "ShortTon=0.00025")>
+    <InlineData("Fahrenheit", "36.5", "Celsius=2.5", "Kelvin=275.65")>
+    <InlineData("CubicInches", "23328", "CubicFeet=13.5", "CubicYards=0.5")>
+    Public Sub FractionalStepsConvertTheSameUnderACommaLocale(ByVal unit As String, ByVal text As String, ByVal ParamArray expected() As String)
+        Dim culture As CultureInfo = CultureInfo.CurrentCulture
+        CultureInfo.CurrentCulture = New CultureInfo("de-DE")
+        Try
+            ConvertsFromThePressedUnit(unit, text, expected)
+        Finally
+            CultureInfo.CurrentCulture = culture
+        End Try
+    End Sub
+
     <Fact>
     Public Sub TextWithNoLeadingNumberConvertsAsZero()
         Using main As frmMain = ShowMain()
