@@ -138,14 +138,14 @@ Public Class CVolume
             cubicCentimeter = mccm
         End Get
     End Property
-    ReadOnly Property cubicDecameter() As String
+    ReadOnly Property cubicDecimeter() As String
         Get
-            cubicDecameter = mcdm
+            cubicDecimeter = mcdm
         End Get
     End Property
-    ReadOnly Property cublicMeter() As String
+    ReadOnly Property cubicMeter() As String
         Get
-            cublicMeter = mcm
+            cubicMeter = mcm
         End Get
     End Property
 

@@ -409,11 +409,11 @@ Partial Public Class frmMain
         txtCubicYards.Text = nObj.cubicYard
         txtCubicMM.Text = nObj.cubicMillimeter
         txtCubicCM.Text = nObj.cubicCentimeter
-        ' The properties cubicDecameter and cublicMeter fill txtCubicDM and txtCubicMeter. Keep
+        ' The properties cubicDecimeter and cubicMeter fill txtCubicDM and txtCubicMeter. Keep
         ' these pairings when the properties or boxes change, because nothing else ties them
         ' together.
-        txtCubicDM.Text = nObj.cubicDecameter
-        txtCubicMeter.Text = nObj.cublicMeter
+        txtCubicDM.Text = nObj.cubicDecimeter
+        txtCubicMeter.Text = nObj.cubicMeter
         nObj = Nothing
         ' This is the same forced full collection as in the capacity handlers, running on every
         ' click.
@@ -441,8 +441,8 @@ Partial Public Class frmMain
         txtCubicYards.Text = nObj.cubicYard
         txtCubicMM.Text = nObj.cubicMillimeter
         txtCubicCM.Text = nObj.cubicCentimeter
-        txtCubicDM.Text = nObj.cubicDecameter
-        txtCubicMeter.Text = nObj.cublicMeter
+        txtCubicDM.Text = nObj.cubicDecimeter
+        txtCubicMeter.Text = nObj.cubicMeter
         nObj = Nothing
         GC.Collect()
     End Sub
@@ -467,8 +467,8 @@ Partial Public Class frmMain
 		txtCubicYards.Text = nObj.cubicYard
 		txtCubicMM.Text = nObj.cubicMillimeter
 		txtCubicCM.Text = nObj.cubicCentimeter
-		txtCubicDM.Text = nObj.cubicDecameter
-		txtCubicMeter.Text = nObj.cublicMeter
+		txtCubicDM.Text = nObj.cubicDecimeter
+		txtCubicMeter.Text = nObj.cubicMeter
 		nObj = Nothing
 		GC.Collect()
 	End Sub
@@ -493,8 +493,8 @@ Partial Public Class frmMain
 		txtCubicYards.Text = nObj.cubicYard
 		txtCubicMM.Text = nObj.cubicMillimeter
 		txtCubicCM.Text = nObj.cubicCentimeter
-		txtCubicDM.Text = nObj.cubicDecameter
-		txtCubicMeter.Text = nObj.cublicMeter
+		txtCubicDM.Text = nObj.cubicDecimeter
+		txtCubicMeter.Text = nObj.cubicMeter
 		nObj = Nothing
 		GC.Collect()
 	End Sub
@@ -519,8 +519,8 @@ Partial Public Class frmMain
 		txtCubicYards.Text = nObj.cubicYard
 		txtCubicMM.Text = nObj.cubicMillimeter
 		txtCubicCM.Text = nObj.cubicCentimeter
-		txtCubicDM.Text = nObj.cubicDecameter
-		txtCubicMeter.Text = nObj.cublicMeter
+		txtCubicDM.Text = nObj.cubicDecimeter
+		txtCubicMeter.Text = nObj.cubicMeter
 		nObj = Nothing
 		GC.Collect()
 	End Sub
@@ -545,8 +545,8 @@ Partial Public Class frmMain
 		txtCubicYards.Text = nObj.cubicYard
 		txtCubicMM.Text = nObj.cubicMillimeter
 		txtCubicCM.Text = nObj.cubicCentimeter
-		txtCubicDM.Text = nObj.cubicDecameter
-		txtCubicMeter.Text = nObj.cublicMeter
+		txtCubicDM.Text = nObj.cubicDecimeter
+		txtCubicMeter.Text = nObj.cubicMeter
 		nObj = Nothing
 		GC.Collect()
 	End Sub
@@ -571,8 +571,8 @@ Partial Public Class frmMain
 		txtCubicYards.Text = nObj.cubicYard
 		txtCubicMM.Text = nObj.cubicMillimeter
 		txtCubicCM.Text = nObj.cubicCentimeter
-		txtCubicDM.Text = nObj.cubicDecameter
-		txtCubicMeter.Text = nObj.cublicMeter
+		txtCubicDM.Text = nObj.cubicDecimeter
+		txtCubicMeter.Text = nObj.cubicMeter
 		nObj = Nothing
 		GC.Collect()
 	End Sub
