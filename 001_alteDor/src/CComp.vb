@@ -31,7 +31,6 @@ Public Class CComp
         Finally
             CultureInfo.CurrentCulture = culture
         End Try
-        Dim ua As Integer
     End Sub
     Public Sub op0()
         ' Each line parses the string stored by the line before it, so the steps must stay in this
