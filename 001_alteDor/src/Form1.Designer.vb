@@ -36,7 +36,7 @@ Partial Class Form1
         '
         'Label1
         '
-        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Label1.ForeColor = System.Drawing.Color.FromArgb(192, 0, 0)
         Me.Label1.Location = New System.Drawing.Point(72, 24)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(504, 184)

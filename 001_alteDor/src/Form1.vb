@@ -181,9 +181,9 @@ End Class
 ''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''''
 Public Class Form1
     ''' <summary>
-    ''' Tick counter. The splash moves on when it reaches 20.
+    ''' Tick counter. The splash moves on when it reaches the progress bar's Maximum.
     ''' </summary>
-    Private up As Integer = 0
+    Private ticks As Integer = 0
     ''' <summary>
     ''' Stays -1 when the licence is already valid, so frmMain shows no countdown.
     ''' </summary>
@@ -216,10 +216,10 @@ Public Class Form1
     ''' The bar moves one step a tick, so it is full (Maximum 20) at tick 20, when the switch comes.
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        up = up + 1
+        ticks = ticks + 1
 
         ProgressBar1.Increment(1)
-        If up >= 20 Then
+        If ticks >= ProgressBar1.Maximum Then
             ' The splash is hidden rather than closed, so it stays alive while frmMain runs.
             Dim nextform As New frmMain(daysLeft)
             nextform.Show()
