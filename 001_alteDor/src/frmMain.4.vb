@@ -5,10 +5,10 @@ Partial Public Class frmMain
     ''' InitializeComponent runs before daysLeft is stored, so the controls exist before any state
     ''' is set.
     ''' </summary>
-    Public sub New(ByVal [days] As Integer)
+    Public Sub New(ByVal days As Integer)
         MyBase.New()
         Me.InitializeComponent()
-        Me.daysLeft = [days]
+        Me.daysLeft = days
     End Sub
 
     ''' <summary>
