@@ -1,9 +1,6 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-#Region "Generic Variables"
-#End Region
-
     ''' <summary>
     ''' Every area handler follows the same steps. It highlights the box that was typed into and
     ''' sets the other ten area boxes to white, so the previous highlight is cleared. It then passes

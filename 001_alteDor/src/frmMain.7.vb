@@ -1,7 +1,5 @@
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
-#Region " Windows Form Designer generated code "
-#End Region
 
     ''' <summary>
     ''' Quart is the source here. Its box is highlighted, opt 5 tells CCapacity which unit

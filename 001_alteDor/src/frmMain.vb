@@ -230,8 +230,4 @@ Partial Public Class frmMain
     ''' </summary>
     Private components As System.ComponentModel.IContainer
 
-#Region "Class Level Variables/Objects"
-
-#End Region
-
 End Class
