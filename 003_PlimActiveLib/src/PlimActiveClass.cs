@@ -94,7 +94,7 @@ namespace PlimActiveLib
 	[Guid("ACEC7F49-A022-4A58-BDBE-FA77556CF628")]
 	[ComSourceInterfaces("PlimActiveLib._DPlimActiveEvents\0\0")]
 	[ClassInterface(ClassInterfaceType.None)]
-	[TypeLibType((short) 34)]
+	[TypeLibType(TypeLibTypeFlags.FCanCreate | TypeLibTypeFlags.FControl)]
 	[ComImport()]
 	public class PlimActiveClass : _DPlimActive, PlimActive, _DPlimActiveEvents_Event
 	{
@@ -172,15 +172,15 @@ namespace PlimActiveLib
 	/// asks the connection point container for.
 	/// </summary>
 	[Guid("898C0D8F-EB17-4CD6-A113-EC2E55889538")]
-	[TypeLibType((short) 4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
 	public interface _DPlimActiveEvents
 	{
 	}
 
 	[ComEventInterface(typeof(_DPlimActiveEvents), typeof(_DPlimActiveEvents_EventProvider))]
-	[TypeLibType((short) 16)]
+	[TypeLibType(TypeLibTypeFlags.FHidden)]
 	[ComVisible(false)]
 	public interface _DPlimActiveEvents_Event
 	{
@@ -200,8 +200,8 @@ namespace PlimActiveLib
 	/// This IID must match the control's type library; change it together with the class above.
 	/// </summary>
 	[Guid("652A8CEC-7C1A-498F-BC91-948FF764422D")]
-	[TypeLibType((short) 4096)]
-	[InterfaceType(2)]
+	[TypeLibType(TypeLibTypeFlags.FDispatchable)]
+	[InterfaceType(ComInterfaceType.InterfaceIsIDispatch)]
 	[ComImport()]
 	public interface _DPlimActive
 	{
