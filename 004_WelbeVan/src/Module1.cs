@@ -1,6 +1,5 @@
 using System;
 using System.Diagnostics;
-using System.Resources;
 using Microsoft.VisualBasic.CompilerServices;
 
 namespace WelbeVan
