@@ -14,7 +14,7 @@ Public Class CArea
     'Square Feet  = mSf
     'Square yards = mSy
     'Acre         = mAcre
-    'Squre Mile   = mSm
+    'Square Mile   = mSm
     'Square mm    = mSmm
     'Square cm    = mScm
     'Square meter = mSmeter
@@ -77,8 +77,8 @@ Public Class CArea
 
     End Sub
 
-#Region "Define Calcutions"
-    'Sqaure Inch
+#Region "Define Calculations"
+    'Square Inch
     Private Sub op0()
         ' Imperial steps: 144 sq in per sq ft, 9 sq ft per sq yd, 4840 sq yd per acre and 640
         ' acres per sq mile. For example, 1296 sq in gives 9 sq ft, then 1 sq yd.
