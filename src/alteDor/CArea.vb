@@ -14,7 +14,7 @@ Public Class CArea
     'Square Feet  = mSf
     'Square yards = mSy
     'Acre         = mAcre
-    'Square Mile   = mSm
+    'Square Mile  = mSm
     'Square mm    = mSmm
     'Square cm    = mScm
     'Square meter = mSmeter
